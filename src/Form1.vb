@@ -2,7 +2,7 @@
 ''' Form that splits STARTING_POINTS among six Stats controls.
 ''' </summary>
 Public Class Form1
-    ' The number of points each stat starts with!
+    ' The number of points there are to split among all the stats!
     Const STARTING_POINTS As Integer = 50
 
     ' Keeps track of the total number of unspent points...
@@ -81,7 +81,7 @@ Public Class Form1
         ' This code is just to show that you can POPULATE multiple controls
         ' by hooking to the same event AND you can LOOP through the controls with DESIGNER properties FILLED IN!
         Dim map As New Dictionary(Of String, Integer)
-        ' "{0,-13}" left-pads names to 13 characters, which is longer than "Constitution", so the
+        ' "{0,-13}" left-aligns names in 13 characters, which is longer than "Constitution", so the
         ' values line up.
         Dim sb As New Text.StringBuilder
 
